@@ -1,0 +1,80 @@
+Option Strict On
+Option Explicit On
+
+
+Namespace My.Resources
+
+    '''<summary>
+    '''  Eine stark typisierte Ressourcenklasse zum Suchen von lokalisierten Zeichenfolgen usw.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Resources.Tools.StronglyTypedResourceBuilder", "2.0.0.0"), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+    Friend Class Resource_FormChartValuesAsTable
+
+        Friend Sub New()
+            MyBase.New()
+        End Sub
+
+        Private Shared resourceMan As Global.System.Resources.ResourceManager
+
+        Private Shared resourceCulture As Global.System.Globalization.CultureInfo
+
+        '''<summary>
+        '''  Gibt die zwischengespeicherte ResourceManager-Instanz zurück, die von dieser Klasse verwendet wird.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Friend Shared ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
+            Get
+                If Object.ReferenceEquals(resourceMan, Nothing) Then
+                    Dim temp As Global.System.Resources.ResourceManager = New Global.System.Resources.ResourceManager("Brachystochrone.Resource_FormChartValuesAsTable", GetType(Resource_FormChartValuesAsTable).Assembly)
+                    resourceMan = temp
+                End If
+                Return resourceMan
+            End Get
+        End Property
+
+        '''<summary>
+        '''  Überschreibt die CurrentUICulture-Eigenschaft des aktuellen Threads für alle
+        '''  Ressourcenzuordnungen, die diese stark typierte Ressourcenklasse verwenden.
+        '''</summary>
+        <Global.System.ComponentModel.EditorBrowsableAttribute(Global.System.ComponentModel.EditorBrowsableState.Advanced)> _
+        Friend Shared Property Culture() As Global.System.Globalization.CultureInfo
+            Get
+                Return resourceCulture
+            End Get
+            Set(ByVal value As Global.System.Globalization.CultureInfo)
+                resourceCulture = value
+            End Set
+        End Property
+
+        Friend Shared ReadOnly Property comboBox_Item1() As String
+            Get
+                Return ResourceManager.GetString("comboBox_Item1", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property comboBox_Item2() As String
+            Get
+                Return ResourceManager.GetString("comboBox_Item2", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property comboBox_Item3() As String
+            Get
+                Return ResourceManager.GetString("comboBox_Item3", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property toolTip_Close_Button() As String
+            Get
+                Return ResourceManager.GetString("toolTip_Close_Button", resourceCulture)
+            End Get
+        End Property
+
+        Friend Shared ReadOnly Property toolTip_Export_Button() As String
+            Get
+                Return ResourceManager.GetString("toolTip_Export_Button", resourceCulture)
+            End Get
+        End Property
+    End Class
+End Namespace

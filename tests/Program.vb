@@ -1,0 +1,43 @@
+''' <summary>
+''' Shared steps of the tests: the program's main window as the program makes it (the default
+''' instance, which the other forms read and write), and closing the dialogs that a step opens.
+''' </summary>
+Friend Module Program
+
+    ''' <summary>A new main window, shown, so that Form1_Load has run.</summary>
+    Friend Function StartForm1() As Global.Brachystochrone.Form1
+        Global.Brachystochrone.My.MyProject.Forms.Form1 = Nothing
+        Dim form As Global.Brachystochrone.Form1 = Global.Brachystochrone.My.MyProject.Forms.Form1
+        form.TopMost = False
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Friend Sub CloseForm1()
+        Global.Brachystochrone.My.MyProject.Forms.Form1 = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Runs action; each form that opens meanwhile is handed to answer (default: closed) and listed.
+    ''' </summary>
+    Friend Function WithDialogs(ByVal action As Action, Optional ByVal answer As Action(Of Form) = Nothing) As List(Of Form)
+        Dim before As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
+        Dim opened As New List(Of Form)
+        Using timer As New Timer With {.Interval = 300}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If f.Visible AndAlso Not before.Contains(f) AndAlso Not opened.Contains(f) Then
+                            opened.Add(f)
+                            If answer Is Nothing Then f.Close() Else answer(f)
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return opened
+    End Function
+
+End Module
