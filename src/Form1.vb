@@ -1386,16 +1386,16 @@ Public Class Form1
 
         ReDim nachkommens(0)
 
-        ToolStripStatusLabel1.Text = My.Resources.Resource_form1.toolStripLabel_work_finished
         ToolStripSplitButton1.Value = 0
 
         UseWaitCursor = False
         nud_Stuetzstellen.Enabled = True
         StartStop.Text = "Start"
-        ' Unchecking raises StartStop_CheckedChanged, which sets stopFlag to True and calls
-        ' freeDll. stopFlag is therefore cleared only after this line; the other order would make
-        ' the next table build stop at its first check.
+        ' Unchecking raises StartStop_CheckedChanged, which sets stopFlag to True, shows the
+        ' interrupted status and calls freeDll. stopFlag and the status are therefore set only after
+        ' this line; the other order would make the next table build stop at its first check.
         StartStop.CheckState = CheckState.Unchecked
+        ToolStripStatusLabel1.Text = My.Resources.Resource_form1.toolStripLabel_work_finished
 
         stopFlag = False
         restart = True

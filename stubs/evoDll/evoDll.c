@@ -1,8 +1,8 @@
 /* Stand-in for evoDll, the native evolution-strategy library that Form1 declares, which cannot be
    had here. A (1,lambda) evolution strategy with self-adapted step sizes: the parent breeds lambda
-   offspring, each with its own step sizes, log-normally mutated, and its values mutated with them;
-   the caller rates the offspring and names the best, which becomes the next parent. Offspring are
-   reflected into the bounds. Exports the functions that Form1's Declare lines name. */
+   offspring, each with its own step sizes (the parent's times one log-normal factor) and its values
+   mutated with them; the caller rates the offspring and names the best, which becomes the next
+   parent. Offspring are reflected into the bounds. Exports the functions that Form1's Declare lines name. */
 #include <math.h>
 #include <stdint.h>
 #include <stdlib.h>
@@ -30,11 +30,11 @@ static double reflect(double y, double lo, double up)
 
 static void breed(void)
 {
-    double tau_all = 1.0 / sqrt(2.0 * n), tau_each = 1.0 / sqrt(2.0 * sqrt((double)n));
+    double tau = 1.0 / sqrt((double)n);
     for (int k = 0; k < LAMBDA; k++) {
-        double common = tau_all * gauss();
+        double factor = exp(tau * gauss());
         for (int64_t i = 0; i < n; i++) {
-            double std = parent_std[i] * exp(common + tau_each * gauss());
+            double std = parent_std[i] * factor;
             child_std[k * n + i] = std;
             child_y[k * n + i] = reflect(parent_y[i] + std * gauss(), lower[i], upper[i]);
         }
