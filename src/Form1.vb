@@ -95,6 +95,7 @@ Public Class Form1
             file.Filter = My.Resources.Resource_form1.save_fileFilter_chart
             file.FilterIndex = 2
             file.SupportMultiDottedExtensions = True
+            file.AddExtension = False 'die Dateiendung wird unten angehängt
             file.FileName = "chart_" + chartsPrinted.ToString
 
             If DialogResult.OK = file.ShowDialog() Then

@@ -27,17 +27,21 @@ Friend Module Program
         Using timer As New Timer With {.Interval = 300}
             AddHandler timer.Tick,
                 Sub()
-                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                        If f.Visible AndAlso Not before.Contains(f) AndAlso Not opened.Contains(f) Then
-                            opened.Add(f)
-                            If answer Is Nothing Then f.Close() Else answer(f)
-                        End If
-                    Next
+                    ' the newest first, one a tick: a dialog may open another over itself
+                    Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o.Visible AndAlso Not before.Contains(o) AndAlso Not opened.Contains(o))
+                    If f Is Nothing Then Return
+                    opened.Add(f)
+                    If answer Is Nothing Then f.Close() Else answer(f)
                 End Sub
             timer.Start()
             action()
         End Using
         Return opened
+    End Function
+
+    ''' <summary>The message of a message box that Mono shows.</summary>
+    Friend Function MessageText(ByVal box As Form) As String
+        Return CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
     End Function
 
 End Module

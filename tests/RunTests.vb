@@ -36,8 +36,8 @@ Public Class RunTests
     Public Sub StopEndsTheRunAndALaterStartCompletes()
         Dim form = StartForm1()
         Try
-            form.nud_Stuetzstellen.Value = 5
-            Using timer As New Timer With {.Interval = 1000}
+            form.nud_Stuetzstellen.Value = 20
+            Using timer As New Timer With {.Interval = 500}
                 AddHandler timer.Tick, Sub()
                                            timer.Stop()
                                            form.StartStop.Checked = False
@@ -48,7 +48,9 @@ Public Class RunTests
             Assert.Equal(Resource_form1.toolStripLabel_work_interruped, form.ToolStripStatusLabel1.Text)
             Assert.Equal("Start", form.StartStop.Text)
             Assert.True(form.MenuStrip1.Enabled)
+            Assert.True(CLng(form.TextBox1_GenerationNumber.Text) < 1000)
 
+            form.nud_Stuetzstellen.Value = 5
             form.StartStop.Checked = True
             AssertFinishedRun(form)
         Finally

@@ -17,4 +17,27 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub SupportPointsRebuildLineAndParabola()
+        Dim form = StartForm1()
+        Try
+            Dim parabel As String = form.TextBox1_parabel.Text
+            form.nud_Stuetzstellen.Value = 3
+            Assert.Equal(5, form.tableGerade.Rows.Count)
+            Assert.Equal(5, form.tableParabel.Rows.Count)
+            For Each series In form.Chart1.Series
+                Assert.Equal(5, series.Points.Count)
+            Next
+            ' the points lie evenly spaced on the line from start to end
+            For i As Integer = 0 To 4
+                Assert.Equal(i * 0.5, CDbl(form.tableGerade.Rows(i)(0)), 9)
+                Assert.Equal(0.75 - i * 0.125, CDbl(form.tableGerade.Rows(i)(1)), 9)
+            Next
+            Assert.NotEqual(parabel, form.TextBox1_parabel.Text)
+            Assert.True(CDbl(form.TextBox1_parabel.Text) < CDbl(form.TextBox1_gerade.Text))
+        Finally
+            CloseForm1()
+        End Try
+    End Sub
+
 End Class
