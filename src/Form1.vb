@@ -147,8 +147,12 @@ Public Class Form1
     End Sub
 
     Private Sub BravotoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BravotoToolStripMenuItem.Click 'Öffnet die Standartinternetseite
-        Dim url = "www.softwarehaus.example"
-        System.Diagnostics.Process.Start(url) 'Öffnen der Webseite in Standartbrowser
+        Dim url = "http://www.softwarehaus.example"
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            System.Diagnostics.Process.Start("xdg-open", url) 'Mono öffnet Webadressen nicht selbst
+        Else
+            System.Diagnostics.Process.Start(url) 'Öffnen der Webseite in Standartbrowser
+        End If
     End Sub
 
     Private Sub LicenseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LicenseToolStripMenuItem.Click
