@@ -49,11 +49,13 @@ Public Class MenuTests
     End Sub
 
     <Fact>
-    Public Sub SaveImageWritesEachOfTheFiveFormatsWithItsExtension()
+    Public Sub SaveImageWritesNothingOnCancelElseEachOfTheFiveFormatsWithItsExtension()
         Dim form = RunForm1()
         Try
             Dim formats = {Drawing.Imaging.ImageFormat.Tiff, Drawing.Imaging.ImageFormat.Jpeg, Drawing.Imaging.ImageFormat.Bmp, Drawing.Imaging.ImageFormat.Gif, Drawing.Imaging.ImageFormat.Png}
             Dim extensions = {".tiff", ".jpeg", ".bmp", ".gif", ".png"}
+            WithDialogs(Sub() form.SpeichernToolStripMenuItem.PerformClick())
+            Assert.Empty(Directory.GetFiles(folder))
             For i As Integer = 0 To 4
                 WithDialogs(Sub() form.SpeichernToolStripMenuItem.PerformClick(), Sub(dialog) SaveAs(dialog, i, "bild" & i))
                 Using image As Drawing.Image = Drawing.Image.FromFile(Path.Combine(folder, "bild" & i & extensions(i)))

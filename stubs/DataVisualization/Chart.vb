@@ -9,6 +9,7 @@ Public Class Chart
     Private Shared ReadOnly imageFormats As ImageFormat() = {ImageFormat.Jpeg, ImageFormat.Png, ImageFormat.Bmp, ImageFormat.Tiff, ImageFormat.Gif}
     Private Const legendWidth As Integer = 130
     Private ReadOnly toolTip As New ToolTip
+    Private toolTipText As String = ""
 
     Public ReadOnly Property ChartAreas As New List(Of ChartArea)
     Public ReadOnly Property Legends As New List(Of Legend)
@@ -49,7 +50,9 @@ Public Class Chart
         MyBase.OnMouseMove(e)
         Dim args As New ToolTipEventArgs With {.HitTestResult = HitTest(e.X, e.Y)}
         RaiseEvent GetToolTipText(Me, args)
-        If toolTip.GetToolTip(Me) <> args.Text Then toolTip.SetToolTip(Me, args.Text)
+        If args.Text = toolTipText Then Return
+        toolTipText = args.Text
+        If toolTipText = "" Then toolTip.Hide(Me) Else toolTip.Show(toolTipText, Me, e.X + 12, e.Y + 16)
     End Sub
 
     ''' <summary>A data point within 4 pixels of (x, y), else the plotting area or nothing.</summary>
