@@ -7,8 +7,8 @@ Public Class ChartArea
     Public Property BackGradientStyle As GradientStyle
     Public Property BorderDashStyle As ChartDashStyle
     Public Property ShadowOffset As Integer
-    Public ReadOnly Property AxisX As New Axis With {.Name = "X axis"}
-    Public ReadOnly Property AxisY As New Axis With {.Name = "Y axis"}
+    Public ReadOnly Property AxisX As New Axis
+    Public ReadOnly Property AxisY As New Axis
     Public ReadOnly Property Area3DStyle As New ChartArea3DStyle
     Public ReadOnly Property CursorX As New Cursor
 End Class
