@@ -1327,6 +1327,8 @@ Public Class Form1
 
                 zeichneKurve(tableNachkommen(CInt(besteNachkommen.GetValue(0))), 2)
             End If
+            ' The box and the check below take the time of the best offspring, the curve just drawn.
+            endZeit = tableÜbersichtNachkommen.Rows(0)(1)
             'self
             TextBox1_brachystochrone.Text = endZeit
 
@@ -1376,7 +1378,7 @@ Public Class Form1
         zeichneKurve(tableBrachistochrone, 2)
 
         'self
-        TextBox1_brachystochrone.Text = endZeit
+        TextBox1_brachystochrone.Text = tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(6)
 
         ToolStripSplitButton1.Value = 100
 

@@ -17,7 +17,7 @@ Public Class RunTests
         Next
         Dim time As Double = CDbl(curve.Rows(curve.Rows.Count - 1)(6))
         Assert.True(time < CDbl(form.TextBox1_parabel.Text), "evolved " & time & ", parabola " & form.TextBox1_parabel.Text)
-        Assert.True(CDbl(form.TextBox1_brachystochrone.Text) < CDbl(form.TextBox1_parabel.Text))
+        Assert.Equal(CStr(time), form.TextBox1_brachystochrone.Text)
         Assert.True(CLng(form.TextBox1_GenerationNumber.Text) > 1)
     End Sub
 
@@ -25,7 +25,16 @@ Public Class RunTests
     Public Sub StartRunsTheEvolutionUntilItSettles()
         Dim form = StartForm1()
         Try
+            ' whenever a generation brings a faster curve, the box shows that curve's time
+            Dim kept As Object = Nothing, missed As New List(Of String)
+            AddHandler form.TextBox1_brachystochrone.TextChanged,
+                Sub()
+                    Dim best As Object = form.tableBrachistochrone.Rows(form.tableBrachistochrone.Rows.Count - 1)(6)
+                    If Not best.Equals(kept) AndAlso form.TextBox1_brachystochrone.Text <> CStr(best) Then missed.Add(form.TextBox1_brachystochrone.Text & " <> " & CStr(best))
+                    kept = best
+                End Sub
             form.StartStop.Checked = True
+            Assert.Empty(missed)
             AssertFinishedRun(form)
         Finally
             CloseForm1()
