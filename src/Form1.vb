@@ -257,6 +257,7 @@ Public Class Form1
         tableGerade = New DataTable(My.Resources.Resource_form1.table_gerade_title)
         tabelleAnlegen(tableGerade)
         endzeit = berechneWerte(tableGerade)
+        If (stopFlag) Then Exit Sub
         ' Series 2 shows the straight line as a placeholder until the evolution draws its own
         ' curve. For the same reason its time box also shows the straight line's time.
         zeichneKurve(tableGerade, 0)
@@ -268,6 +269,7 @@ Public Class Form1
 
         tableParabel = New DataTable(My.Resources.Resource_form1.table_parabel_title)
         tabelleAnlegen(tableParabel)
+        If (stopFlag) Then Exit Sub
         endzeit = berechneWerte(tableParabel)
         zeichneKurve(tableParabel, 1)
 
@@ -480,7 +482,6 @@ Public Class Form1
             For i = 0 To nud_Stuetzstellen.Value + 1 Step 1
                 Application.DoEvents()
                 If (stopFlag) Then
-                    stopFlag = False
                     Exit Sub
                 End If
                 '#########  refresh variable  ########
@@ -512,7 +513,6 @@ Public Class Form1
             For i = 0 To tableGerade.Rows.Count - 1 Step 1
                 Application.DoEvents()
                 If (stopFlag) Then
-                    stopFlag = False
                     Exit Sub
                 End If
                 '#########  refresh variable  ########
@@ -576,7 +576,6 @@ Public Class Form1
             For i = 1 To nud_Stuetzstellen.Value Step +1
                 Application.DoEvents()
                 If (stopFlag) Then
-                    stopFlag = False
                     Exit Function
                 End If
 
@@ -1086,8 +1085,8 @@ Public Class Form1
             nud_Stuetzstellen.Enabled = True
             UseWaitCursor = False
 
-            ' Whichever loop sees stopFlag first clears it. A stop clicked while a table is being
-            ' built therefore aborts that build and leaves the table partly filled.
+            ' A stop clicked while a table is being built aborts that build and every later one;
+            ' the table builders leave stopFlag set, and DoEvolution clears it when it ends the run.
             stopFlag = True
             restart = True
             ToolStripStatusLabel1.Text = My.Resources.Resource_form1.toolStripLabel_work_interruped
@@ -1152,9 +1151,19 @@ Public Class Form1
         ' columns, so this order must stay.
         tableBrachistochrone = New DataTable(My.Resources.Resource_form1.table_brachysto_title)
         tabelleAnlegen(tableBrachistochrone)
+        If (stopFlag) Then
+            stopFlag = False
+            Exit Sub
+        End If
 
         'self setStartWerte includes start value on which you iterate
         anzahlWerte = setzeStartwerte()
+        ' 0 means the library refused the start values: the run ends as a stop ends it.
+        If anzahlWerte = 0 Then
+            StartStop.CheckState = CheckState.Unchecked
+            stopFlag = False
+            Exit Sub
+        End If
 
         besteNachkommen = New Integer(anzahlMaximaleBesteNachkommen - 1) {}
         tableBrachistochrone.Clear()
