@@ -1147,7 +1147,7 @@ Public Class Form1
 
 
         ' The brachistochrone table is first filled with the straight line's points so
-        ' setzeStartwerte can read them. Clear at 1060 then drops those rows but keeps the
+        ' setzeStartwerte can read them. The Clear after it then drops those rows but keeps the
         ' columns, so this order must stay.
         tableBrachistochrone = New DataTable(My.Resources.Resource_form1.table_brachysto_title)
         tabelleAnlegen(tableBrachistochrone)
@@ -1394,7 +1394,7 @@ Public Class Form1
         'free evo
         For nummer = 0 To lamda - 1 Step 1
             ' Each offspring array is shrunk to one element and the offspring array to one entry.
-            ' The next run allocates new arrays at 1061 and 1102.
+            ' The next run allocates new arrays with New INDIV and ReDim.
             ReDim nachkommens(nummer).std(0)
             ReDim nachkommens(nummer).w(0)
             ReDim nachkommens(nummer).y(0)
