@@ -868,7 +868,7 @@ Public Class Form1
                         Do
                             itable = tableArray(counter)
 
-                            output.WriteLine(My.Resources.Resource_form1.save_Table_title & " " & itable.TableName.ToString & ":")
+                            output.WriteLine(My.Resources.Resource_form1.save_Table_title & " " & itable.TableName & ":")
 
                             ' Durchlauf 1x Eine Spaltenüberschrift
                             For index = 0 To Count(tableGerade)
@@ -1275,7 +1275,7 @@ Public Class Form1
 
             'Schreibe alle nachkommen aus tableÜbersichtNachkommen in array besteNachkommen
             For i = 0 To anzahlMaximaleBesteNachkommen - 1
-                besteNachkommen.SetValue(tableÜbersichtNachkommen.Rows(i)(0), i)
+                besteNachkommen(i) = tableÜbersichtNachkommen.Rows(i)(0)
             Next
 
 
@@ -1284,16 +1284,16 @@ Public Class Form1
             ' range.
             If tmp = 0 Then
                 'die daten des besten nachkommen in der tabelleBrachistochrone abspeichern 
-                For v1 = 0 To tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows.Count - 1
+                For v1 = 0 To tableNachkommen(besteNachkommen(0)).Rows.Count - 1
                     ' Only columns 0 to 5 are copied per row. Total time and distance are set on
                     ' the last row afterwards.
                     tableBrachystochrone_neu = tableBrachistochrone.NewRow
-                    tableBrachystochrone_neu(0) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(0)
-                    tableBrachystochrone_neu(1) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(1)
-                    tableBrachystochrone_neu(2) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(2)
-                    tableBrachystochrone_neu(3) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(3)
-                    tableBrachystochrone_neu(4) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(4)
-                    tableBrachystochrone_neu(5) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(5)
+                    tableBrachystochrone_neu(0) = tableNachkommen(besteNachkommen(0)).Rows(v1)(0)
+                    tableBrachystochrone_neu(1) = tableNachkommen(besteNachkommen(0)).Rows(v1)(1)
+                    tableBrachystochrone_neu(2) = tableNachkommen(besteNachkommen(0)).Rows(v1)(2)
+                    tableBrachystochrone_neu(3) = tableNachkommen(besteNachkommen(0)).Rows(v1)(3)
+                    tableBrachystochrone_neu(4) = tableNachkommen(besteNachkommen(0)).Rows(v1)(4)
+                    tableBrachystochrone_neu(5) = tableNachkommen(besteNachkommen(0)).Rows(v1)(5)
 
                     tableBrachistochrone.Rows.Add(tableBrachystochrone_neu)
                 Next
@@ -1302,7 +1302,7 @@ Public Class Form1
                 tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(6) = tableÜbersichtNachkommen.Rows(0)(1)
                 ' Both tables have the same row count here because the rows were just copied one
                 ' to one, so the brachistochrone's last index addresses the offspring's last row.
-                tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(7) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(tableBrachistochrone.Rows.Count - 1)(7)
+                tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(7) = tableNachkommen(besteNachkommen(0)).Rows(tableBrachistochrone.Rows.Count - 1)(7)
 
             End If
 
@@ -1312,20 +1312,20 @@ Public Class Form1
             If (tableÜbersichtNachkommen.Rows(0)(1) < tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(6)) Then
                 tableBrachistochrone.Rows.Clear()
                 'speichere alle Nachkommen bis zum ersten Zeitabschnitt
-                For v1 = 0 To tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows.Count - 1
+                For v1 = 0 To tableNachkommen(besteNachkommen(0)).Rows.Count - 1
                     tableBrachystochrone_neu = tableBrachistochrone.NewRow
-                    tableBrachystochrone_neu(0) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(0)
-                    tableBrachystochrone_neu(1) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(1)
-                    tableBrachystochrone_neu(2) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(2)
-                    tableBrachystochrone_neu(3) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(3)
-                    tableBrachystochrone_neu(4) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(4)
-                    tableBrachystochrone_neu(5) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(v1)(5)
+                    tableBrachystochrone_neu(0) = tableNachkommen(besteNachkommen(0)).Rows(v1)(0)
+                    tableBrachystochrone_neu(1) = tableNachkommen(besteNachkommen(0)).Rows(v1)(1)
+                    tableBrachystochrone_neu(2) = tableNachkommen(besteNachkommen(0)).Rows(v1)(2)
+                    tableBrachystochrone_neu(3) = tableNachkommen(besteNachkommen(0)).Rows(v1)(3)
+                    tableBrachystochrone_neu(4) = tableNachkommen(besteNachkommen(0)).Rows(v1)(4)
+                    tableBrachystochrone_neu(5) = tableNachkommen(besteNachkommen(0)).Rows(v1)(5)
                     tableBrachistochrone.Rows.Add(tableBrachystochrone_neu)
                 Next
 
                 'add gesamstrecke und gesamtzeit
                 tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(6) = tableÜbersichtNachkommen.Rows(0)(1)
-                tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(7) = tableNachkommen(CInt(besteNachkommen.GetValue(0))).Rows(tableBrachistochrone.Rows.Count - 1)(7)
+                tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(7) = tableNachkommen(besteNachkommen(0)).Rows(tableBrachistochrone.Rows.Count - 1)(7)
 
             End If
 
@@ -1334,7 +1334,7 @@ Public Class Form1
 
                 Chart1.Series(2).Points.Clear()
 
-                zeichneKurve(tableNachkommen(CInt(besteNachkommen.GetValue(0))), 2)
+                zeichneKurve(tableNachkommen(besteNachkommen(0)), 2)
             End If
             ' The box and the check below take the time of the best offspring, the curve just drawn.
             endZeit = tableÜbersichtNachkommen.Rows(0)(1)
