@@ -86,7 +86,6 @@ Public Class Form1
         Else
             Dim file As New SaveFileDialog()
             Dim username As String = ""
-            Dim time As Long = 100
             Dim datei As String = ""
             ToolStripStatusLabel1.Text = My.Resources.Resource_form1.toolStripLabel_chart_save
             username = Environ("USERNAME")
@@ -360,16 +359,14 @@ Public Class Form1
     ''' of 500 ms the opacity is 250 / 500 = 0.5.
     ''' </summary>
     Public Sub SetFormOpacity(ByRef frm As Form, Optional ByVal WaitFor As Integer = 4000) 'Formular langsam einblenden
-        Dim startZeit, vergangen, endOpacity As Integer
-        Dim dauer As Integer = WaitFor
+        Dim startZeit, vergangen As Integer
         startZeit = Environment.TickCount
-        endOpacity = 1
         frm.Refresh()
         Do
             vergangen = Environment.TickCount - startZeit
-            frm.Opacity = vergangen / dauer
-        Loop While vergangen < dauer
-        frm.Opacity = endOpacity
+            frm.Opacity = vergangen / WaitFor
+        Loop While vergangen < WaitFor
+        frm.Opacity = 1
     End Sub
 
     Private Sub Form1_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed 'Entladen der Dll als Form1 aus dem Speicher entfernt
@@ -828,7 +825,6 @@ Public Class Form1
             Dim counter As Integer = 0
             Dim file As New SaveFileDialog()
             Dim username As String = ""
-            Dim time As Long = 100
             Dim trennzeichen As String = " ; "
             Dim datei As String
 

@@ -12,18 +12,16 @@ Public Class Form_License
     ''' 2000 ms of 4000 gives 0.5.
     ''' </summary>
     Public Sub SetFormOpacity(ByRef frm As Form, Optional ByVal WaitFor As Integer = 4000)
-        Dim userInputTime As Integer = WaitFor
         Dim diffTicks As Integer
         Dim startTicks As Integer = Environment.TickCount
-        Dim maxOpacity As Integer = 1
         frm.Refresh()
 
         Do
             diffTicks = Environment.TickCount - startTicks
-            frm.Opacity = diffTicks / userInputTime
-        Loop While diffTicks < userInputTime
+            frm.Opacity = diffTicks / WaitFor
+        Loop While diffTicks < WaitFor
 
-        frm.Opacity = maxOpacity
+        frm.Opacity = 1
     End Sub
 
 End Class
