@@ -1369,9 +1369,8 @@ Public Class Form1
 
             Try
                 ' This hands back the number of this generation's fastest offspring before the
-                ' next round of get_Nachkommen_y. The count 1 matches
-                ' anzahlMaximaleBesteNachkommen.
-                set_BesteNachkommen(besteNachkommen, 1)
+                ' next round of get_Nachkommen_y.
+                set_BesteNachkommen(besteNachkommen, anzahlMaximaleBesteNachkommen)
             Catch ex As Exception
                 Fehlermeldung(My.Resources.Resource_form1.errorMessage_EvoDll + ex.Message)
                 Exit Sub
