@@ -44,7 +44,7 @@ Partial Class Form1
         Me.LicenseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.BahngeometrieToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
-        Me.ToolStripSplitButton1 = New System.Windows.Forms.ToolStripProgressBar()
+        Me.ToolStripProgressBar1 = New System.Windows.Forms.ToolStripProgressBar()
         Me.ToolStripStatusLabel1 = New System.Windows.Forms.ToolStripStatusLabel()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.TextBox1_GenerationNumber = New System.Windows.Forms.TextBox()
@@ -265,16 +265,16 @@ Partial Class Form1
         'StatusStrip1
         '
         Me.StatusStrip1.BackColor = System.Drawing.SystemColors.GradientInactiveCaption
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripSplitButton1, Me.ToolStripStatusLabel1})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripProgressBar1, Me.ToolStripStatusLabel1})
         resources.ApplyResources(Me.StatusStrip1, "StatusStrip1")
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.SizingGrip = False
         '
-        'ToolStripSplitButton1
+        'ToolStripProgressBar1
         '
-        resources.ApplyResources(Me.ToolStripSplitButton1, "ToolStripSplitButton1")
-        Me.ToolStripSplitButton1.Margin = New System.Windows.Forms.Padding(2, 3, 8, 3)
-        Me.ToolStripSplitButton1.Name = "ToolStripSplitButton1"
+        resources.ApplyResources(Me.ToolStripProgressBar1, "ToolStripProgressBar1")
+        Me.ToolStripProgressBar1.Margin = New System.Windows.Forms.Padding(2, 3, 8, 3)
+        Me.ToolStripProgressBar1.Name = "ToolStripProgressBar1"
         '
         'ToolStripStatusLabel1
         '
@@ -455,7 +455,7 @@ Partial Class Form1
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
-    Friend WithEvents ToolStripSplitButton1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
     Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents ExportierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LicenseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

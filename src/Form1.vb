@@ -10,7 +10,7 @@ Imports System.Text
 ''' </summary>
 Public Class Form1
 
-    Dim chartsPrinted As Integer = 0 'Zählt, wieviele Screenshots des Programms bereits erstellt
+    Dim chartsSaved As Integer = 0 'Zählt, wieviele Screenshots des Programms bereits erstellt
     Dim chartsExported As Integer = 0 'Zählt, wieviele Exporationen des Programms bereits erstellt
     Dim zufallsgenerator As New Random
     Dim lamda As Long = 9 'Anzahl der Nachkommen in einem Teilabschnitt (Zeitschrittlängen)
@@ -95,7 +95,7 @@ Public Class Form1
             file.FilterIndex = 2
             file.SupportMultiDottedExtensions = True
             file.AddExtension = False 'die Dateiendung wird unten angehängt
-            file.FileName = "chart_" + chartsPrinted.ToString
+            file.FileName = "chart_" + chartsSaved.ToString
 
             If DialogResult.OK = file.ShowDialog() Then
 
@@ -128,7 +128,7 @@ Public Class Form1
 
                 ToolStripStatusLabel1.Text = " "
                 ' Counts saved images. It only varies the default file name.
-                chartsPrinted += 1
+                chartsSaved += 1
             End If
         End If
 
@@ -136,11 +136,11 @@ Public Class Form1
 
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        Dim frmdialog2 As New AboutDialog
+        Dim frmDialog As New AboutDialog
 
         ToolStripStatusLabel1.Text = My.Resources.Resource_form1.toolStripLabel_about
 
-        frmdialog2.ShowDialog()
+        frmDialog.ShowDialog()
 
         ToolStripStatusLabel1.Text = ""
     End Sub
@@ -345,10 +345,9 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Returns the last column index, not the count: 8 columns give 7. Callers use it as an
-    ''' inclusive For bound.
+    ''' 8 columns give 7. Callers use it as an inclusive For bound.
     ''' </summary>
-    Private Function Count(ByRef dt As DataTable) As Integer 'Methode für den Datenexport array für Spalten 
+    Private Function lastColumnIndex(ByRef dt As DataTable) As Integer 'Methode für den Datenexport array für Spalten 
 
 
         Return dt.Columns.Count - 1
@@ -586,7 +585,7 @@ Public Class Form1
 
             'New Entry is last Y Position
 
-            ToolStripSplitButton1.Value = 10
+            ToolStripProgressBar1.Value = 10
             dv.Sort = My.Resources.Resource_form1.table_gerade_x
             ' ToTable builds a new table and replaces the field, so any earlier reference to
             ' tableGerade still points to the unsorted table. With the distinct flag set, rows
@@ -867,11 +866,11 @@ Public Class Form1
                             output.WriteLine(My.Resources.Resource_form1.save_Table_title & " " & itable.TableName & ":")
 
                             ' Durchlauf 1x Eine Spaltenüberschrift
-                            For index = 0 To Count(tableGerade)
+                            For index = 0 To lastColumnIndex(tableGerade)
                                 ' Schreibt Spaltenüberschriften
                                 output.Write(itable.Columns(index))
 
-                                If index < Count(tableGerade) Then
+                                If index < lastColumnIndex(tableGerade) Then
                                     output.Write(trennzeichen)
                                 End If
                             Next
@@ -884,13 +883,13 @@ Public Class Form1
 
 
                                 ' Durchlaufe alle Spalten mit Datenzellen
-                                For index1 = 0 To Count(tableGerade)
+                                For index1 = 0 To lastColumnIndex(tableGerade)
                                     ' Schreibt in Zellen nur wenn Daten vorhanden
                                     If Not Convert.IsDBNull(rec(index1)) Then
                                         output.Write(rec(index1).ToString())
                                     End If
 
-                                    If index1 < Count(tableGerade) Then
+                                    If index1 < lastColumnIndex(tableGerade) Then
                                         output.Write(trennzeichen)
                                     End If
                                 Next
@@ -984,8 +983,8 @@ Public Class Form1
 
     Private Sub EvolutionLibraryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EvolutionLibraryToolStripMenuItem.Click
         'Einstellungsfenster öffnen
-        Dim frmCounter As New FormSettingsEvoLib
-        frmCounter.Show()
+        Dim frm As New FormSettingsEvoLib
+        frm.Show()
     End Sub
 
     Private Sub Button1_rotate_left_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1_rotate_left.Click
@@ -1011,7 +1010,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1_rotate_up.Click
+    Private Sub Button1_rotate_up_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1_rotate_up.Click
 
         ' Inclination is kept within −90 to 90. From 90 the next click wraps to −90 + 10 = −80.
         If Chart1.ChartAreas(0).Area3DStyle.Inclination < 90 Then
@@ -1022,7 +1021,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2_rotate_down.Click
+    Private Sub Button2_rotate_down_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2_rotate_down.Click
 
         ' From −90 the next click gives 90 − 10 = 80.
         If Chart1.ChartAreas(0).Area3DStyle.Inclination > -90 Then
@@ -1088,7 +1087,7 @@ Public Class Form1
             ToolStripStatusLabel1.Text = My.Resources.Resource_form1.toolStripLabel_work_interruped
 
             'Routine fertig
-            ToolStripSplitButton1.Value = 0
+            ToolStripProgressBar1.Value = 0
         End If
     End Sub
 
@@ -1104,7 +1103,7 @@ Public Class Form1
         Dim nachkommens As INDIV()
         'number of attributes in DATENTYP IndivDataTyp is 2 because Q have to add. don't set attributes each time if dll memory is free 
         Dim tableRow_neu, tableBrachystochrone_neu, tableRow_neuNachkommen As DataRow
-        Dim tmp As Long
+        Dim durchlauf As Long
         Dim endZeit As Double = 0
         Dim zähler As Integer = 10
         Dim endZeit_alt As Double = 0.0
@@ -1172,7 +1171,7 @@ Public Class Form1
         Dim testborderValue As Long = 5
         'set nachkommen today, tomorrow and after tomorrow
 
-        For tmp = 0 To durchläufe
+        For durchlauf = 0 To durchläufe
 
             Try
 
@@ -1278,7 +1277,7 @@ Public Class Form1
             ' The first generation is stored unconditionally, so that the comparison below always
             ' finds a last row with a total time. On an empty table that row index would be out of
             ' range.
-            If tmp = 0 Then
+            If durchlauf = 0 Then
                 'die daten des besten nachkommen in der tabelleBrachistochrone abspeichern 
                 For v1 = 0 To tableNachkommen(besteNachkommen(0)).Rows.Count - 1
                     ' Only columns 0 to 5 are copied per row. Total time and distance are set on
@@ -1357,14 +1356,14 @@ Public Class Form1
 
             ' The progress bar steps once every 5 generations and wraps to 0 above 95, so it
             ' cycles during long runs.
-            If tmp = testborderValue Then
+            If durchlauf = testborderValue Then
                 testborderValue += 5
-                ToolStripSplitButton1.PerformStep()
+                ToolStripProgressBar1.PerformStep()
             End If
 
             'self experiment include proggresbar
-            If ToolStripSplitButton1.Value > 95 Then
-                ToolStripSplitButton1.Value = 0
+            If ToolStripProgressBar1.Value > 95 Then
+                ToolStripProgressBar1.Value = 0
             End If
 
             Try
@@ -1384,7 +1383,7 @@ Public Class Form1
         'self
         TextBox1_brachystochrone.Text = tableBrachistochrone.Rows(tableBrachistochrone.Rows.Count - 1)(6)
 
-        ToolStripSplitButton1.Value = 100
+        ToolStripProgressBar1.Value = 100
 
         'free evo
         For nummer = 0 To lamda - 1 Step 1
@@ -1397,7 +1396,7 @@ Public Class Form1
 
         ReDim nachkommens(0)
 
-        ToolStripSplitButton1.Value = 0
+        ToolStripProgressBar1.Value = 0
 
         UseWaitCursor = False
         nud_Stuetzstellen.Enabled = True
@@ -1429,7 +1428,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub BreiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BahngeometrieToolStripMenuItem.Click
+    Private Sub BahngeometrieToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BahngeometrieToolStripMenuItem.Click
         'Einstellungsfenster öffnen
         Dim frm As New FormSettingsEvoLib
         ' The dialog is modal, so the rebuild below runs only after it closes and uses any

@@ -6,7 +6,7 @@ Public Class FormSettingsEvoLib
     ''' Values reach Form1 only on OK; Cancel closes without writing, so Form1 keeps its previous
     ''' end point and bound.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btOK.Click
+    Private Sub btOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btOK.Click
         Try
             ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
             ' Übertragung der Endposition der Geraden (XPosGerade, YPosGerade) 
@@ -39,7 +39,7 @@ Public Class FormSettingsEvoLib
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCancel.Click
+    Private Sub btCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCancel.Click
         Me.Close()
     End Sub
     ''' <summary>
